@@ -1,0 +1,4 @@
+'The report window: the preview's HTML is handed to WebBrowser1.
+Public Class ShowHTMLRpt
+
+End Class
