@@ -92,4 +92,170 @@ Public Class HSCodesTests
         Assert.False(f.cmdEdt.Enabled)
     End Sub
 
+    <Fact>
+    Public Sub Find_ListsOnlyCodesWhoseDescriptionContainsTheText()
+        Dim f = Open()
+        f.FindStr.Text = "horse"
+        Assert.Equal({"0101.21"}, Listed(f))
+        Seed("0102.29", "NOS", "Horses for slaughter", 0)
+        f.Find_Now.PerformClick()
+        Assert.Equal({"0101.21", "0102.29"}, Listed(f))
+    End Sub
+
+    <Fact>
+    Public Sub OpenCode_ShowsItsFieldsAndStatus_EditBecomesAvailable()
+        Dim f = Open()
+        DoubleClickRow(f, 1)
+        Assert.Equal({"0201.10", "KGS", "Carcasses of bovine animals"}, {f.hscode.Text, f.hsunit.Text, f.hsdesc.Text})
+        Assert.Equal({"SEED", "2026-01-01 10:00"}, {f.entruser.Text, f.entrdttm.Text})
+        Assert.False(f.Inactive.Checked)
+        Assert.True(f.cmdEdt.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Add_StoresTheRowWithWhoAndWhen_AndListsIt()
+        Dim f = Open()
+        f.cmdNew.PerformClick()
+        f.hscode.Text = "0401.10" : f.hsunit.Text = "LTR" : f.hsdesc.Text = "Milk"
+        f.cmdSav.PerformClick()
+        Dim r = Stored("0401.10")
+        Assert.Equal({"LTR", "Milk", "TESTER", "TESTER"}, {r("hsunit"), r("hsdesc"), r("entruser"), r("updtuser")})
+        Assert.StartsWith(Format(Now(), "yyyy-MM-dd"), CStr(r("entrdttm")))
+        Assert.StartsWith(Format(Now(), "yyyy-MM-dd"), CStr(r("updtdttm")))
+        Assert.Contains("0401.10", Listed(f))
+        Assert.Equal("0", f.hscode.Text) 'FindNow leaves "0" in the code box after Save
+    End Sub
+
+    <Fact>
+    Public Sub Edit_StoresTheNewUnitAndDescriptionUnderTheSameCode()
+        Dim f = Open()
+        DoubleClickRow(f, 0)
+        f.cmdEdt.PerformClick()
+        f.hsunit.Text = "HDS" : f.hsdesc.Text = "Live horses"
+        f.cmdSav.PerformClick()
+        Dim r = Stored("0101.21")
+        Assert.Equal({"HDS", "Live horses", "SEED", "TESTER"}, {r("hsunit"), r("hsdesc"), r("entruser"), r("updtuser")})
+        Assert.Equal({"0101.21", "0201.10"}, Listed(f))
+    End Sub
+
+    <Fact>
+    Public Sub Inactive_TickingFillsWhoAndWhen_UntickingClears_SaveStoresIt()
+        Dim f = Open()
+        DoubleClickRow(f, 0)
+        f.cmdEdt.PerformClick()
+        f.Inactive.Checked = True
+        Assert.Equal("TESTER", f.inactuser.Text)
+        Assert.NotEqual("", f.inactdttm.Text)
+        f.Inactive.Checked = False
+        Assert.Equal({"", ""}, {f.inactuser.Text, f.inactdttm.Text})
+        f.Inactive.Checked = True
+        Dim stamp = f.inactdttm.Text
+        f.cmdSav.PerformClick()
+        Dim r = Stored("0101.21")
+        Assert.Equal({"1", "TESTER", stamp}, {CStr(r("inactive")), r("inactuser"), r("inactdttm")})
+    End Sub
+
+    <Fact>
+    Public Sub Undo_DropsTheChangesAndReturnsToBrowsing()
+        Dim f = Open()
+        DoubleClickRow(f, 0)
+        f.cmdEdt.PerformClick()
+        f.hsdesc.Text = "Changed"
+        f.cmdRev.PerformClick()
+        Assert.Equal("Live pure-bred horses", Stored("0101.21")("hsdesc"))
+        Assert.True(f.hsdesc.ReadOnly)
+        Assert.False(f.cmdSav.Enabled)
+        Assert.True(f.cmdNew.Enabled)
+        Assert.Equal("", f.hsdesc.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Preview_ShowsTheReportOfTheListedCodes()
+        Dim f = Open()
+        Assert.Equal({"ShowHTMLRpt"}, Answering(Sub() f.cmdPrvw.PerformClick()))
+        Dim html = CStr(GetType(Global.ICHSCODES.ICHSCodes).GetMethod("ConvertToHtmlFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing))
+        For Each part In {"TEST COMPANY LTD.", "HS Codes", "0101.21", "NOS", "Live pure-bred horses", "0201.10", "KGS", "Carcasses of bovine animals"}
+            Assert.Contains(part, html)
+        Next
+        Assert.DoesNotContain("0301.11", html)
+    End Sub
+
+    <Fact>
+    Public Sub Preview_WithNothingListed_SaysSoAndOpensNoWindow()
+        Dim f = Open()
+        f.FindStr.Text = "no such description"
+        Dim seen = Answering(Sub() f.cmdPrvw.PerformClick())
+        Assert.Single(seen)
+        Assert.EndsWith("|Data not exist for selected criteria", seen(0))
+    End Sub
+
+    <Fact>
+    Public Sub Close_ClosesTheScreen()
+        Dim f = Open()
+        f.cmdExt.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    'There is no window manager under Xvfb: give the X input focus to the form, as a user's click on it would.
+    Private Declare Function XOpenDisplay Lib "libX11" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XSetInputFocus Lib "libX11" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11" (ByVal display As IntPtr) As Integer
+
+    <Fact>
+    Public Sub EnterInTheCodeBox_MovesToTheUnitBox()
+        'Keys are pre-processed in the message loop of Application.Run alone, so the form runs as the menu program runs it.
+        Dim f As New Global.ICHSCODES.ICHSCodes, focused = "", t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               If focused = "" Then
+                                   f.cmdNew.PerformClick()
+                                   Dim display = XOpenDisplay(IntPtr.Zero)
+                                   XSetInputFocus(display, f.Handle, 2, IntPtr.Zero)
+                                   XCloseDisplay(display)
+                                   SendKeys.Send("{ENTER}")
+                                   focused = "-"
+                               Else
+                                   focused = f.ActiveControl.Name
+                                   t.Stop() : f.Close()
+                               End If
+                           End Sub
+        t.Start()
+        Application.Run(f)
+        Assert.Equal("hsunit", focused)
+    End Sub
+
+    <Fact>
+    Public Sub Save_WithAnEmptyField_WarnsAndStoresNothing()
+        Dim f = Open()
+        f.cmdNew.PerformClick()
+        For Each c In {({"", "KGS", "Desc", "WARNING|Code not properly entered!"}),
+                       ({"9999.01", "", "Desc", "WARNING|Unit not properly entered!"}),
+                       ({"9999.01", "KGS", " ", "WARNING|Descripton not properly entered!"})}
+            f.hscode.Text = c(0) : f.hsunit.Text = c(1) : f.hsdesc.Text = c(2)
+            Assert.Equal({c(3)}, Answering(Sub() f.cmdSav.PerformClick()))
+        Next
+        Assert.Equal(3, getdata(dsnCompType, dsnCompStr, "select * from ICHSCodes").Rows.Count)
+        Assert.True(f.cmdSav.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AccessWithoutAddOrEdit_LeavesNewAndEditDisabled()
+        sAccess = "0000"
+        Dim f = Open()
+        DoubleClickRow(f, 0)
+        Assert.False(f.cmdNew.Enabled)
+        Assert.False(f.cmdEdt.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Save_RefusedByTheDatabase_ShowsExecSqlMessage_AndGoesOn()
+        Dim f = Open()
+        f.cmdNew.PerformClick()
+        f.hscode.Text = New String("9"c, 30) : f.hsunit.Text = "KGS" : f.hsdesc.Text = "Too long a code"
+        Dim seen = Answering(Sub() f.cmdSav.PerformClick())
+        Assert.Single(seen)
+        Assert.Contains("Data too long for column 'hscode'", seen(0))
+        Assert.Equal(3, getdata(dsnCompType, dsnCompStr, "select * from ICHSCodes").Rows.Count)
+        Assert.True(f.cmdSav.Enabled)
+    End Sub
+
 End Class
