@@ -156,6 +156,7 @@ Public Class ICHSCodes
         Dim mErrCode As VariantType
 
         misErrors = VariantType.Empty
+        mErrMessage = ""
 
         If misErrors <= 0 And Len(Trim(hscode.Text)) <= 0 Then
             mErrCode = MsgBox("Code not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
@@ -174,6 +175,10 @@ Public Class ICHSCodes
         Else
             mQuery = "hscode='" & Trim(hscode.Text) & "' "
             If check_tranexist(dsnCompType, dsnCompStr, "ICHSCodes", mQuery) = True Then
+                If CurRec <= 0 And check_tranexist(dsnCompType, dsnCompStr, "ICHSCodes", mQuery & "and (iscancel is null or iscancel<=0) ") Then
+                    MsgBox("Code already exists!", MsgBoxStyle.OkOnly, "WARNING")
+                    Return
+                End If
             Else ' insert
                 mQuery = "Insert Into ICHSCodes(hscode,"
                 mQuery = mQuery & "iscancel,entruser,entrdttm) "
@@ -230,7 +235,7 @@ Public Class ICHSCodes
     End Sub
 
     Private Sub FindNow()
-        hscode.Text = 0
+        If AddMode = VariantType.Empty And CurRec = VariantType.Empty Then hscode.Text = ""
         mFindQuery = "select HSCode,HSUnit,HSDesc from ICHSCodes "
         mFindQuery = mFindQuery & "where (iscancel is null or iscancel<=0) "
         mFindCond = Trim(Replace(FindStr.Text, "'", ""))

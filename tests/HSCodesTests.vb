@@ -117,13 +117,20 @@ Public Class HSCodesTests
         Dim f = Open()
         f.cmdNew.PerformClick()
         f.hscode.Text = "0401.10" : f.hsunit.Text = "LTR" : f.hsdesc.Text = "Milk"
+        f.FindStr.Text = "Mil"
         f.cmdSav.PerformClick()
         Dim r = Stored("0401.10")
         Assert.Equal({"LTR", "Milk", "TESTER", "TESTER"}, {r("hsunit"), r("hsdesc"), r("entruser"), r("updtuser")})
         Assert.StartsWith(Format(Now(), "yyyy-MM-dd"), CStr(r("entrdttm")))
         Assert.StartsWith(Format(Now(), "yyyy-MM-dd"), CStr(r("updtdttm")))
-        Assert.Contains("0401.10", Listed(f))
-        Assert.Equal("0", f.hscode.Text) 'FindNow leaves "0" in the code box after Save
+        Assert.Equal({"0401.10"}, Listed(f))
+        Assert.Equal("", f.hscode.Text)
+        'A cancelled code may be added again.
+        f.FindStr.Text = ""
+        f.cmdNew.PerformClick()
+        f.hscode.Text = "0301.11" : f.hsunit.Text = "NOS" : f.hsdesc.Text = "Ornamental fish"
+        Assert.Empty(Answering(Sub() f.cmdSav.PerformClick()))
+        Assert.Equal({"0101.21", "0201.10", "0301.11", "0401.10"}, Listed(f))
     End Sub
 
     <Fact>
@@ -131,6 +138,7 @@ Public Class HSCodesTests
         Dim f = Open()
         DoubleClickRow(f, 0)
         f.cmdEdt.PerformClick()
+        f.FindStr.Text = "o"
         f.hsunit.Text = "HDS" : f.hsdesc.Text = "Live horses"
         f.cmdSav.PerformClick()
         Dim r = Stored("0101.21")
@@ -224,16 +232,18 @@ Public Class HSCodesTests
     End Sub
 
     <Fact>
-    Public Sub Save_WithAnEmptyField_WarnsAndStoresNothing()
+    Public Sub Save_WithAnEmptyFieldOrANewCodeThatExists_WarnsAndStoresNothing()
         Dim f = Open()
         f.cmdNew.PerformClick()
         For Each c In {({"", "KGS", "Desc", "WARNING|Code not properly entered!"}),
                        ({"9999.01", "", "Desc", "WARNING|Unit not properly entered!"}),
-                       ({"9999.01", "KGS", " ", "WARNING|Descripton not properly entered!"})}
+                       ({"9999.01", "KGS", " ", "WARNING|Descripton not properly entered!"}),
+                       ({"0201.10", "NOS", "Desc", "WARNING|Code already exists!"})}
             f.hscode.Text = c(0) : f.hsunit.Text = c(1) : f.hsdesc.Text = c(2)
             Assert.Equal({c(3)}, Answering(Sub() f.cmdSav.PerformClick()))
         Next
         Assert.Equal(3, getdata(dsnCompType, dsnCompStr, "select * from ICHSCodes").Rows.Count)
+        Assert.Equal("Carcasses of bovine animals", Stored("0201.10")("hsdesc"))
         Assert.True(f.cmdSav.Enabled)
     End Sub
 
@@ -256,6 +266,13 @@ Public Class HSCodesTests
         Assert.Contains("Data too long for column 'hscode'", seen(0))
         Assert.Equal(3, getdata(dsnCompType, dsnCompStr, "select * from ICHSCodes").Rows.Count)
         Assert.True(f.cmdSav.Enabled)
+        'A later edit of an existing code is still stored.
+        f.cmdRev.PerformClick()
+        DoubleClickRow(f, 0)
+        f.cmdEdt.PerformClick()
+        f.hsdesc.Text = "Live horses"
+        f.cmdSav.PerformClick()
+        Assert.Equal("Live horses", Stored("0101.21")("hsdesc"))
     End Sub
 
 End Class
