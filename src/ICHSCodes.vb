@@ -175,7 +175,7 @@ Public Class ICHSCodes
         Else
             mQuery = "hscode='" & Trim(hscode.Text) & "' "
             If check_tranexist(dsnCompType, dsnCompStr, "ICHSCodes", mQuery) = True Then
-                If CurRec <= 0 And check_tranexist(dsnCompType, dsnCompStr, "ICHSCodes", mQuery & "and (iscancel is null or iscancel<=0) ") Then
+                If CurRec <= 0 AndAlso check_tranexist(dsnCompType, dsnCompStr, "ICHSCodes", mQuery & "and (iscancel is null or iscancel<=0) ") Then
                     MsgBox("Code already exists!", MsgBoxStyle.OkOnly, "WARNING")
                     Return
                 End If
