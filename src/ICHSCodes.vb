@@ -37,7 +37,7 @@ Public Class ICHSCodes
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Private Sub GLChrtCtrl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ICHSCodes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim fvi As Object
         Dim strModPath As String
         Dim str_version As String = ""
@@ -324,7 +324,7 @@ Public Class ICHSCodes
     Private Sub GridFind_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridFind.CellContentClick
     End Sub
 
-    Private Sub cmdPrnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrvw.Click
+    Private Sub cmdPrvw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrvw.Click
         Dim mHTM As String
         sIsErrors = 0
 
