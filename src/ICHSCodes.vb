@@ -366,16 +366,14 @@ Public Class ICHSCodes
         sb.Append("<center><h1>" & scompnameprint & "</center></h1>")
         sb.Append("<center><h3>" & "HS Codes" & "</center></h3>")
         sb.Append("<br />")
-        Dim Crow_Str As String = ""
-        Crow_Str = "ROWID,HSCODE,HSUNIT,HSDESC"
-        Dim Crow_Right As String = ""
-        Crow_Right = "ROWID"
+        Dim PrintColumns As String = "ROWID,HSCODE,HSUNIT,HSDESC"
+        Dim RightColumns As String = "ROWID"
         sb.Append("<p class='ex1'>")
         sb.Append("<table width='100%' align='center' border='1px' cellpadding='5' cellspacing='0' ")
         sb.Append("style='border: solid 1px blue; font-size: x-small;'>")
         sb.Append("<tr align='center' valign='top'>")
         For columnHeader As Integer = 0 To GridFind.Columns.Count - 1
-            If Crow_Str.Contains(GridFind.Columns(columnHeader).Name.ToUpper) Then
+            If PrintColumns.Contains(GridFind.Columns(columnHeader).Name.ToUpper) Then
                 sb.Append("<td align='center' valign='top' style='border: solid 1px blue;'>")
                 sb.Append(GridFind.Columns(columnHeader).HeaderText)
                 sb.Append("</td>")
@@ -385,8 +383,8 @@ Public Class ICHSCodes
         For rowCount As Integer = 0 To GridFind.Rows.Count - 1
             sb.Append("<tr align='left' valign='top'>")
             For columnCount As Integer = 0 To GridFind.Columns.Count - 1
-                If Crow_Str.Contains(GridFind.Columns(columnCount).Name.ToUpper) Then
-                    If Crow_Right.Contains(GridFind.Columns(columnCount).Name.ToUpper) Then
+                If PrintColumns.Contains(GridFind.Columns(columnCount).Name.ToUpper) Then
+                    If RightColumns.Contains(GridFind.Columns(columnCount).Name.ToUpper) Then
                         sb.Append("<td align='right' valign='top' style='border: solid 1px blue;'>")
                         If IsDBNull(GridFind.Rows(rowCount).Cells(columnCount).Value) Then
                             sb.Append("&nbsp")
