@@ -15,7 +15,7 @@ Public Class ICHSCodes
         Dim KeyPreFlag As Keys = msg.WParam.ToInt32()
         Select Case KeyPreFlag
             Case Keys.Enter
-                Select Case Me.ActiveControl.GetType().Name.Trim().ToString().ToUpper()
+                Select Case Me.ActiveControl.GetType().Name.ToUpper()
 
                     Case "TextBox".ToUpper
 
@@ -38,7 +38,7 @@ Public Class ICHSCodes
     End Function
 
     Private Sub ICHSCodes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim fvi As Object
+        Dim fvi As FileVersionInfo
         Dim strModPath As String
         Dim str_version As String = ""
         strModPath = Me.GetType.Assembly.GetName.Name
@@ -51,10 +51,10 @@ Public Class ICHSCodes
         End If
         Me.Text = sMenudesc & " @ " & sCompName & " (" & sUserId & ") Ver. " & str_version
 
-        AlowAdd = IIf(Mid(sAccess, 1, 1) = "1", True, False)
-        AlowEdt = IIf(Mid(sAccess, 2, 1) = "1", True, False)
-        AlowDel = IIf(Mid(sAccess, 3, 1) = "1", True, False)
-        AlowPrnt = IIf(Mid(sAccess, 4, 1) = "1", True, False)
+        AlowAdd = Mid(sAccess, 1, 1) = "1"
+        AlowEdt = Mid(sAccess, 2, 1) = "1"
+        AlowDel = Mid(sAccess, 3, 1) = "1"
+        AlowPrnt = Mid(sAccess, 4, 1) = "1"
 
 
         ActiInit = VariantType.Empty
@@ -153,21 +153,19 @@ Public Class ICHSCodes
         hsdesc.Text = Trim(Replace(hsdesc.Text, "'", ""))
         hsunit.Text = Trim(Replace(hsunit.Text, "'", ""))
 
-        Dim mErrCode As VariantType
-
         misErrors = VariantType.Empty
         mErrMessage = ""
 
         If misErrors <= 0 And Len(Trim(hscode.Text)) <= 0 Then
-            mErrCode = MsgBox("Code not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Code not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
         If misErrors <= 0 And Len(Trim(hsunit.Text)) <= 0 Then
-            mErrCode = MsgBox("Unit not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Unit not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
         If misErrors <= 0 And Len(Trim(hsdesc.Text)) <= 0 Then
-            mErrCode = MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
+            MsgBox("Descripton not properly entered!", MsgBoxStyle.OkOnly, "WARNING")
             misErrors = misErrors + 1
         End If
         If misErrors > 0 Then
@@ -244,7 +242,6 @@ Public Class ICHSCodes
             mFindQuery = mFindQuery & "and HSDesc like '%" & Trim(mFindCond) & "%' "
         End If
         mFindQuery = mFindQuery & "order by HSCode "
-        dtFindHelpData = New DataTable("FindHelpData")
         dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery)
         GridFind.DataSource = dtFindHelpData.DefaultView
         SetupGridFindView()
@@ -336,7 +333,6 @@ Public Class ICHSCodes
                 MsgBox("Data not exist for selected criteria")
             Else
                 Me.Cursor = Cursors.Default
-                mHTM = ""
                 mHTM = ConvertToHtmlFile()
                 Me.Cursor = Cursors.Default
                 Dim frmPreview As New ShowHTMLRpt
@@ -349,7 +345,6 @@ Public Class ICHSCodes
     End Sub
 
     Private Function ConvertToHtmlFile() As String
-        ConvertToHtmlFile = ""
         Dim sb As New System.Text.StringBuilder
         sb.Append("<html xmlns='http://www.w3.org/1999/xhtml'>")
         sb.Append("<head>")
