@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
 Public Class ICHSCodes
 
     Dim ActiInit As VariantType
