@@ -8,12 +8,7 @@ Public Class HSCodesTests
         sMenudesc = "HS Codes" : sCompName = "Test Company" : scompnameprint = "TEST COMPANY LTD."
         sUserId = "TESTER" : sAccess = "1111" : dsnCompType = "MySqlConnector" : dsnCompStr = TestDsn
         sComponentPath = IO.Path.GetDirectoryName(GetType(Globals).Assembly.Location)
-        Using con As New MySqlConnector.MySqlConnection(TestDsn)
-            con.Open()
-            Using cmd As New MySqlConnector.MySqlCommand("delete from ICHSCodes", con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        Assert.Equal("", exec_sql(dsnCompType, dsnCompStr, "delete from ICHSCodes"))
         Seed("0201.10", "KGS", "Carcasses of bovine animals", 0)
         Seed("0101.21", "NOS", "Live pure-bred horses", 0)
         Seed("0301.11", "KGS", "Ornamental fish", 1)
